@@ -110,7 +110,7 @@ Partial Public Class Form1
             ' The port is saved only after a full handshake. False overwrites the file rather than
             ' appending.
             file = My.Computer.FileSystem.OpenTextFileWriter(Application.UserAppDataPath & "/COM.txt", False)
-            file.WriteLine(myRadioCOM(myRadioCOM.Index).Tag)
+            file.WriteLine(CInt(a))
             file.Close()
             txtConnessione.SelectionStart = txtConnessione.TextLength
             cmdConnessione.Enabled = True
