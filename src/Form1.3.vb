@@ -165,6 +165,7 @@ Partial Public Class Form1
             txtConnessione.SelectionStart = txtConnessione.TextLength
             cmdDataOra.Enabled = False
             cmdTimer.Enabled = False
+            cmdCanali.Enabled = False
             cmdDisconnetti.Enabled = False
             cmdLetturaContinua.Enabled = False
             cmdStartLetturaContinua.Enabled = False
