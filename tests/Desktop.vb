@@ -120,6 +120,16 @@ Public Class Desktop
         Return Program()
     End Function
 
+    ''' <summary>Whether a panel is the one in front.</summary>
+    Public Shared Function InFront(ByVal panel As Control) As Boolean
+        Return panel.Parent.Controls.GetChildIndex(panel) = 0
+    End Function
+
+    ''' <summary>A new file name in the temporary home.</summary>
+    Public Shared Function Saved(ByVal name As String) As String
+        Return Path.Combine(Home, Guid.NewGuid().ToString("N") & "-" & name)
+    End Function
+
     ''' <summary>Clicks a button; the person answers, in order, the dialogs that it opens.</summary>
     Public Shared Sub Press(ByVal button As Button, ParamArray person As Func(Of Form, Boolean)())
         Answering(AddressOf button.PerformClick, person)

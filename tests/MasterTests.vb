@@ -5,14 +5,6 @@ Imports WD400.Tests.Desktop
 <Collection("Desktop")>
 Public Class MasterTests
 
-    Private Shared Function InFront(ByVal panel As Control) As Boolean
-        Return panel.Parent.Controls.GetChildIndex(panel) = 0
-    End Function
-
-    Private Shared Function Saved(ByVal name As String) As String
-        Return Path.Combine(Home, Guid.NewGuid().ToString("N") & "-" & name)
-    End Function
-
     <Fact>
     Public Sub StartShowsTheConnectionPanelAndTheSavedPort()
         OnUi(Sub()
