@@ -95,6 +95,15 @@ Public Class DataloggerTests
              End Sub)
     End Sub
 
+    ''' <summary>Writes a value to the datalogger, clears it and reads it back.</summary>
+    Private Shared Sub WritesAndReadsBack(ByVal field As TextBox, ByVal value As String, ByVal write As Button, ByVal read As Button)
+        field.Text = value
+        Press(write)
+        field.Clear()
+        Press(read)
+        Assert.Equal(value, field.Text)
+    End Sub
+
     <Fact>
     Public Sub TimerReadsAndWritesTheTimerAndThePrePower()
         OnUi(Sub()
@@ -109,11 +118,7 @@ Public Class DataloggerTests
                  Press(form.cmdLeggiTimer)
                  Assert.Equal({"1", "30", "20"}, {form.txtOreTimer.Text, form.txtMinTimer.Text, form.txtSecTimer.Text})
 
-                 form.txtPreAccensione.Text = "25"
-                 Press(form.cmdScriviPreaccensione)
-                 form.txtPreAccensione.Clear()
-                 Press(form.cmdLeggiPreaccensione)
-                 Assert.Equal("25", form.txtPreAccensione.Text)
+                 WritesAndReadsBack(form.txtPreAccensione, "25", form.cmdScriviPreaccensione, form.cmdLeggiPreaccensione)
              End Sub)
     End Sub
 
@@ -176,11 +181,7 @@ Public Class DataloggerTests
                  Press(form.cmdLeggiRadio)
                  Assert.Equal(written, RadioFields(form))
 
-                 form.txtSfasamento.Text = "12"
-                 Press(form.cmdScriviSfasamento)
-                 form.txtSfasamento.Clear()
-                 Press(form.cmdLeggiSfasamento)
-                 Assert.Equal("12", form.txtSfasamento.Text)
+                 WritesAndReadsBack(form.txtSfasamento, "12", form.cmdScriviSfasamento, form.cmdLeggiSfasamento)
              End Sub)
     End Sub
 
@@ -225,10 +226,7 @@ Public Class DataloggerTests
                  Assert.Equal(preview, File.ReadAllText(target).Trim())
 
                  form.txtB2.Clear()
-                 Dim refused As String = Saved("radio.rd")
-                 Press(form.cmdScriviFileRadio, Choose(refused), Reply(DialogResult.OK))
-                 Assert.Equal({"Please retrieve channels parameters first."}, Messages)
-                 Assert.False(File.Exists(refused))
+                 Refuses(form.cmdScriviFileRadio, "Please retrieve channels parameters first.")
              End Sub)
     End Sub
 

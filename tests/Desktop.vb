@@ -130,6 +130,14 @@ Public Class Desktop
         Return Path.Combine(Home, Guid.NewGuid().ToString("N") & "-" & name)
     End Function
 
+    ''' <summary>Presses a button that asks for a new file, and checks that it refuses with a message and writes nothing.</summary>
+    Public Shared Sub Refuses(ByVal button As Button, ByVal message As String)
+        Dim refused As String = Saved("refused")
+        Press(button, Choose(refused), Reply(DialogResult.OK))
+        Assert.Equal({message}, Messages)
+        Assert.False(File.Exists(refused))
+    End Sub
+
     ''' <summary>Clicks a button; the person answers, in order, the dialogs that it opens.</summary>
     Public Shared Sub Press(ByVal button As Button, ParamArray person As Func(Of Form, Boolean)())
         Answering(AddressOf button.PerformClick, person)

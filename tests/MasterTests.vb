@@ -75,11 +75,8 @@ Public Class MasterTests
                  Press(form.cmdAnnullaTestoFile)
                  Assert.Equal("", File.ReadAllText(cancelled))
 
-                 Dim refused As String = Saved("ftpserver.txt")
                  form.txtMasterIPUser.Text = " "
-                 Press(form.cmdConfigurazioneMasterScrivi, Choose(refused), Reply(DialogResult.OK))
-                 Assert.Equal({"Please specify every parameter for Gateway Master."}, Messages)
-                 Assert.False(File.Exists(refused))
+                 Refuses(form.cmdConfigurazioneMasterScrivi, "Please specify every parameter for Gateway Master.")
              End Sub)
     End Sub
 
@@ -108,11 +105,8 @@ Public Class MasterTests
                  Press(form.cmdOKTestoFile, Reply(DialogResult.OK))
                  Assert.Equal("internet.sim.test", File.ReadAllText(target).Trim())
 
-                 Dim refused As String = Saved("apn.txt")
                  form.txtMasterAPN.Text = ""
-                 Press(form.cmdAPN, Choose(refused), Reply(DialogResult.OK))
-                 Assert.Equal({"Insert an APN for your SIM."}, Messages)
-                 Assert.False(File.Exists(refused))
+                 Refuses(form.cmdAPN, "Insert an APN for your SIM.")
              End Sub)
     End Sub
 
