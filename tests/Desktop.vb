@@ -56,7 +56,6 @@ Public Class Desktop
             Sub()
                 Application.SetUnhandledExceptionMode(UnhandledExceptionMode.ThrowException)
                 ui = New Control()
-                ui.CreateControl()
                 Dim handle As IntPtr = ui.Handle
                 Dim person As New Windows.Forms.Timer With {.Interval = 100}
                 AddHandler person.Tick, AddressOf Answer

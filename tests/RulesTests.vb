@@ -7,8 +7,8 @@ Public Class RulesTests
 
     <Fact>
     Public Sub ParseFindsEveryPairTheLastOneWithoutACommaAndNothingForAMissingKey()
-        Global.WD400.JSon.Parse(vbTab & "{" & vbCrLf & vbTab & """host"": ""ftp://10.0.0.1""," & vbCrLf & " ""port"" : ""21""," & vbCrLf & """name"": ""GW 1""" & vbCrLf & "}")
-        Assert.Equal("ftp://10.0.0.1", Global.WD400.JSon.TrovaValore("host"))
+        Global.WD400.JSon.Parse(vbTab & "{" & vbCrLf & vbTab & """host"": ""ftp://gateway.test""," & vbCrLf & " ""port"" : ""21""," & vbCrLf & """name"": ""GW 1""" & vbCrLf & "}")
+        Assert.Equal("ftp://gateway.test", Global.WD400.JSon.TrovaValore("host"))
         Assert.Equal("21", Global.WD400.JSon.TrovaValore("port"))
         Assert.Equal("GW 1", Global.WD400.JSon.TrovaValore("name"))
         Assert.Equal("", Global.WD400.JSon.TrovaValore("user"))
