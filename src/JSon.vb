@@ -23,6 +23,9 @@ Module JSon
         Destra = Right(A, Len(A) - Pos2)
         A = Destra
 
+        ' Emptied first, so that a text with no pair leaves no keys, not Nothing or an earlier text's.
+        ReDim objChiavi(-1)
+        ReDim objValori(-1)
         Pos3 = InStr(A, ":")
         Pos1 = 0
         Do While Pos3 > 0
@@ -35,9 +38,11 @@ Module JSon
             Pos4 = InStr(A, ",")
             ' The last pair has no trailing comma, so it ends at "}".
             If Pos4 <= 0 Then Pos4 = InStr(A, "}")
+            ' A cut-off text, with neither, ends its last value where the text ends.
+            If Pos4 <= 0 Then Pos4 = Len(A) + 1
 
             Sinistra = Left(A, Pos4 - 1)
-            Destra = Right(A, Len(A) - Pos4)
+            Destra = Mid(A, Pos4 + 1)
             Dim StMaValore As String
             StMaValore = Replace(Sinistra, """", "")
 

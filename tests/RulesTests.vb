@@ -15,6 +15,16 @@ Public Class RulesTests
     End Sub
 
     <Fact>
+    Public Sub ParseReadsACutOffTextAndATextWithNoPairFromTheStart()
+        Global.WD400.JSon.objChiavi = Nothing
+        Global.WD400.JSon.objValori = Nothing
+        Global.WD400.JSon.Parse("{}")
+        Assert.Equal("", Global.WD400.JSon.TrovaValore("host"))
+        Global.WD400.JSon.Parse("{""host"": ""gateway.test"", ""port"": ""21""")
+        Assert.Equal("21", Global.WD400.JSon.TrovaValore("port"))
+    End Sub
+
+    <Fact>
     Public Sub UploadReturnsFalseWhenNoServerAnswers()
         Dim probe As New TcpListener(Net.IPAddress.Loopback, 0)
         probe.Start()
