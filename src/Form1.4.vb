@@ -364,10 +364,10 @@ Partial Public Class Form1
         TextLine = TextLine + Chr(9) + Chr(9) + Chr(34) + "ch1" + Chr(34) + ": " + "[0,100,0,1," + Chr(34) + "TEMP" + Chr(34) + "]," + vbNewLine
 
         'modbus
-        TextLine = TextLine + Chr(9) + Chr(9) + Chr(34) + "ch2" + Chr(34) + ": [" + txtC0.Text + "," + txtD0.Text + "," + txtC0.Text + "," + txtD0.Text + ",""CH2" + Chr(34) + "]," + vbNewLine
-        TextLine = TextLine + Chr(9) + Chr(9) + Chr(34) + "ch3" + Chr(34) + ": [" + txtC1.Text + "," + txtD1.Text + "," + txtC1.Text + "," + txtD1.Text + ",""CH3" + Chr(34) + "]," + vbNewLine
-        TextLine = TextLine + Chr(9) + Chr(9) + Chr(34) + "ch4" + Chr(34) + ": [" + txtC2.Text + "," + txtD2.Text + "," + txtC2.Text + "," + txtD2.Text + ",""CH4" + Chr(34) + "]," + vbNewLine
-        TextLine = TextLine + Chr(9) + Chr(9) + Chr(34) + "ch5" + Chr(34) + ": [" + txtC3.Text + "," + txtD3.Text + "," + txtC3.Text + "," + txtD3.Text + ",""CH5" + Chr(34) + "]," + vbNewLine
+        TextLine = TextLine + Chr(9) + Chr(9) + Chr(34) + "ch2" + Chr(34) + ": [" + txtA0.Text + "," + txtB0.Text + "," + txtC0.Text + "," + txtD0.Text + ",""CH2" + Chr(34) + "]," + vbNewLine
+        TextLine = TextLine + Chr(9) + Chr(9) + Chr(34) + "ch3" + Chr(34) + ": [" + txtA1.Text + "," + txtB1.Text + "," + txtC1.Text + "," + txtD1.Text + ",""CH3" + Chr(34) + "]," + vbNewLine
+        TextLine = TextLine + Chr(9) + Chr(9) + Chr(34) + "ch4" + Chr(34) + ": [" + txtA2.Text + "," + txtB2.Text + "," + txtC2.Text + "," + txtD2.Text + ",""CH4" + Chr(34) + "]," + vbNewLine
+        TextLine = TextLine + Chr(9) + Chr(9) + Chr(34) + "ch5" + Chr(34) + ": [" + txtA3.Text + "," + txtB3.Text + "," + txtC3.Text + "," + txtD3.Text + ",""CH5" + Chr(34) + "]," + vbNewLine
 
         'metto 6 allarmi FISSI
         ' prima casella max o min (0 o 1), i valori sono moltiplicati per 100 rispetto alla casella di testo

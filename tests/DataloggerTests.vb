@@ -219,7 +219,10 @@ Public Class DataloggerTests
                  Dim preview As String = form.txtTestoFile.Text
                  Assert.StartsWith("""00-11-aa-bb-22-cc-33-dd"" : {", preview)
                  Assert.Contains("""nome"": """ & form.txtNomeRadio.Text & """", preview)
-                 Assert.Contains("""ch2"": [" & form.txtC0.Text & "," & form.txtD0.Text & ",", preview)
+                 For channel As Integer = 0 To 3
+                     Dim coefficient As String() = Coefficients(form).Skip(4 * channel).Take(4).Select(Function(f) f.Text).ToArray()
+                     Assert.Contains("""ch" & channel + 2 & """: [" & String.Join(",", coefficient) & ",""CH" & channel + 2 & """]", preview)
+                 Next
                  Assert.Contains("""sfasamento"": """ & form.txtSfasamento.Text & """", preview)
                  Press(form.cmdOKTestoFile, Reply(DialogResult.OK))
                  Assert.Equal({"File saved."}, Messages)
