@@ -460,7 +460,8 @@ Partial Public Class Form1
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
             txtFileRadio.Text = ""
             OpenFileDialog1.Dispose()
-
+            ' The destination opened in step 1 is released, left empty.
+            file.Close()
             Exit Sub
         End If
 

@@ -208,6 +208,15 @@ Public Class Desktop
                End Function
     End Function
 
+    ''' <summary>Presses a file dialog's Cancel button.</summary>
+    Public Shared Function Cancel() As Func(Of Form, Boolean)
+        Return Function(dialog)
+                   If FileNameBox(dialog) Is Nothing Then Return False
+                   Controls(dialog).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Cancel").PerformClick()
+                   Return True
+               End Function
+    End Function
+
     ''' <summary>Reads the file name that a file dialog proposes, then presses its button.</summary>
     Public Shared Function Accept(ByVal proposed As Action(Of String)) As Func(Of Form, Boolean)
         Return Function(dialog)

@@ -111,13 +111,17 @@ Public Class MasterTests
     End Sub
 
     <Fact>
-    Public Sub WriteRadioListJoinsTheChosenRadioFiles()
+    Public Sub WriteRadioListJoinsTheChosenRadioFilesAndReleasesACancelledList()
         OnUi(Sub()
                  Dim form As Global.WD400.Form1 = Program()
                  Press(form.cmdFileConfigurazione)
                  Dim first As String = Saved("a.rd"), second As String = Saved("b.rd"), target As String = Saved("radiolist.txt")
                  File.WriteAllText(first, """00-11"" : {""nome"": ""A""}")
                  File.WriteAllText(second, """00-22"" : {""nome"": ""B""}")
+                 Dim cancelled As String = Saved("radiolist.txt")
+                 Press(form.cmdScegliFileRadioPerRadioList, Reply(DialogResult.OK), Choose(cancelled), Reply(DialogResult.OK), Cancel())
+                 File.AppendAllText(cancelled, "")
+                 Assert.Equal("", File.ReadAllText(cancelled))
                  Press(form.cmdScegliFileRadioPerRadioList, Reply(DialogResult.OK), Choose(target), Reply(DialogResult.OK), Choose(first, second))
                  Dim list As String = "{" & vbCrLf & """00-11"" : {""nome"": ""A""}," & vbCrLf & """00-22"" : {""nome"": ""B""}" & vbCrLf & "}"
                  Assert.Equal(list, form.txtTestoFile.Text)
