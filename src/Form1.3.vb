@@ -7,7 +7,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Set by the Stop button and polled by the live-reading loop. The loop runs on the UI thread,
+    ''' Set by the Stop and Disconnect buttons and polled by the live-reading loop. The loop runs on the UI thread,
     ''' so the click only gets through during that loop's Application.DoEvents call.
     ''' </summary>
     Public StopLetturaContinua As Boolean = False
@@ -153,6 +153,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub cmdDisconnetti_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdDisconnetti.Click
+        ' A live reading under way stops at its next check, before it writes to the closed port.
+        StopLetturaContinua = True
         Try
             Seriale.ChiudiSeriale(SerialPort1)
             Strumenti.Attendi(1000)
@@ -402,7 +404,8 @@ Partial Public Class Form1
             Application.DoEvents()
         End While
         cmdStopLetturaContinua.Enabled = False
-        cmdStartLetturaContinua.Enabled = True
+        ' Stays disabled when Disconnect ended the loop.
+        cmdStartLetturaContinua.Enabled = SerialPort1.IsOpen
     End Sub
 
     Private Sub cmdStopLetturaContinua_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdStopLetturaContinua.Click

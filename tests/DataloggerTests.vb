@@ -59,13 +59,19 @@ Public Class DataloggerTests
     End Sub
 
     <Fact>
-    Public Sub DisconnectClosesThePortAndDisablesThePanels()
+    Public Sub DisconnectClosesThePortAndDisablesThePanelsAlsoDuringReading()
         OnUi(Sub()
                  Dim form As Global.WD400.Form1 = Connected(Function(f) f.cmdConnessione)
                  Press(form.cmdDisconnetti)
                  Assert.False(form.SerialPort1.IsOpen)
                  Assert.EndsWith("Connessone chiusa.", form.txtConnessione.Text)
                  Assert.All(PanelButtons(form), Sub(b) Assert.False(b.Enabled))
+
+                 form = Connected(Function(f) f.cmdLetturaContinua)
+                 Press(form.cmdStartLetturaContinua, Once(Function() form.cmdStopLetturaContinua.Enabled, AddressOf form.cmdDisconnetti.PerformClick))
+                 Assert.Empty(Messages)
+                 Assert.False(form.SerialPort1.IsOpen)
+                 Assert.False(form.cmdStartLetturaContinua.Enabled)
              End Sub)
     End Sub
 
