@@ -13,7 +13,9 @@ Module Seriale
     Public Function ApriSeriale(ByVal mySeriale As System.IO.Ports.SerialPort, ByVal qualeCOM As Integer) As Boolean
 
         Try
-            ' qualeCOM 3 gives "COM3".
+            ' qualeCOM 3 gives "COM3". A port's name can be set only while it is closed, so a port
+            ' left open, such as one where no datalogger answered, is closed first.
+            If mySeriale.IsOpen = True Then mySeriale.Close()
             mySeriale.PortName = "COM" + qualeCOM.ToString
             If mySeriale.IsOpen = False Then
                 mySeriale.Open()
@@ -55,15 +57,17 @@ Module Seriale
 
     Public Function LeggiSeriale() As String
         Try
-            ' Restores the comma separator and starts Form1.Timer1. The loop ends only when other
-            ' code sets StringaSerialeRicevuta or TempoScaduto. "%%" means timeout or error.
+            ' Restores the comma separator and starts Form1.Timer1. The loop ends when other code
+            ' sets StringaSerialeRicevuta or TempoScaduto, or after Timeout ms, as Timer1 cannot tick
+            ' while the loop holds the UI thread. "%%" means timeout or error.
             Separatore = ","
             TempoScaduto = False
             Dim Rt As String
             Form1.Timer1.Enabled = True
+            Dim Scadenza As Date = Now.AddMilliseconds(Timeout)
             StringaSerialeRicevuta = StringaSeriale.Contains(Separatore)
-            Do Until StringaSerialeRicevuta = True Or TempoScaduto = True : Loop
-            If TempoScaduto = True Then Return "%%"
+            Do Until StringaSerialeRicevuta = True Or TempoScaduto = True Or Now > Scadenza : Loop
+            If TempoScaduto = True Or StringaSerialeRicevuta = False Then Return "%%"
             ' For example, the text "12,34," returns "12" and leaves "34,".
             Rt = Left(StringaSeriale, InStr(StringaSeriale, Separatore) - 1)
             StringaSeriale = Right(StringaSeriale, Len(StringaSeriale) - InStr(StringaSeriale, Separatore))
@@ -76,15 +80,17 @@ Module Seriale
 
 
     ''' <summary>
-    ''' Has no timeout: it waits until the separator is flagged as received. The remainder also has
-    ''' its CRLF pairs removed.
+    ''' Waits until the separator is flagged as received, or returns "%%" after Timeout ms. The
+    ''' remainder also has its CRLF pairs removed.
     ''' </summary>
     Public Function LeggiSerialeChunk(ByVal Separatore As String) As String
 
         Seriale.Separatore = Separatore
         Dim Rt As String
+        Dim Scadenza As Date = Now.AddMilliseconds(Timeout)
         StringaSerialeRicevuta = StringaSeriale.Contains(Seriale.Separatore)
-        Do Until StringaSerialeRicevuta = True : Loop
+        Do Until StringaSerialeRicevuta = True Or Now > Scadenza : Loop
+        If StringaSerialeRicevuta = False Then Return "%%"
         Rt = Left(StringaSeriale, InStr(StringaSeriale, Seriale.Separatore) - 1)
         StringaSeriale = Replace(Right(StringaSeriale, Len(StringaSeriale) - InStr(StringaSeriale, Seriale.Separatore)), vbCrLf, "")
 

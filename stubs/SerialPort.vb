@@ -25,8 +25,8 @@ Namespace Global.System.IO.Ports
         Public Property DtrEnable As Boolean
         Public Property ReadTimeout As Integer
         Public Property WriteBufferSize As Integer
-        Public Property PortName As String = "COM1"
 
+        Private name As String = "COM1"
         Private device As FileStream
         Private receiver As Thread
         Private ReadOnly received As New StringBuilder
@@ -51,6 +51,17 @@ Namespace Global.System.IO.Ports
         Public Sub New(ByVal container As IContainer)
             container.Add(Me)
         End Sub
+
+        ''' <summary>As on the real port, the name can be set only while the port is closed.</summary>
+        Public Property PortName As String
+            Get
+                Return name
+            End Get
+            Set(ByVal value As String)
+                If IsOpen Then Throw New InvalidOperationException("The port is already open.")
+                name = value
+            End Set
+        End Property
 
         Public ReadOnly Property IsOpen As Boolean
             Get

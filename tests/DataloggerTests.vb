@@ -33,12 +33,17 @@ Public Class DataloggerTests
     End Function
 
     <Fact>
-    Public Sub ConnectFindsTheDataloggerOnCom3NotOnAnEmptyPortAndKeepsTheRestoredPort()
+    Public Sub ConnectFindsTheDataloggerOnCom3NotOnAnEmptyOrSilentPortAndKeepsTheRestoredPort()
         OnUi(Sub()
                  Dim form As Global.WD400.Form1 = Restart()
                  Port(form, "COM01").PerformClick()
                  Press(form.cmdConnetti)
                  Assert.EndsWith("Datalogger non trovato.", form.txtConnessione.Text)
+
+                 Plug("COM5", "sleep 600")
+                 Port(form, "COM05").PerformClick()
+                 Press(form.cmdConnetti)
+                 Assert.EndsWith("Datalogger non found.", form.txtConnessione.Text)
 
                  Port(form, "COM03").PerformClick()
                  Press(form.cmdConnetti)

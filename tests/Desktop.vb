@@ -25,9 +25,12 @@ Public Class Desktop
     Public Shared FtpFolder As String
     Public Shared ReadOnly Messages As New List(Of String)
 
+    ''' <summary>The datalogger stand-in, as a command for socat to run.</summary>
+    Public Shared ReadOnly DataloggerStandIn As String = "mono " & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Datalogger.exe")
+
     Private Shared ui As Control
     Private Shared ReadOnly answers As New List(Of Func(Of Form, Boolean))
-    Private ReadOnly servers As New List(Of Process)
+    Private Shared ReadOnly servers As New List(Of Process)
 
     Public Sub New()
         Home = Path.Combine(Path.GetTempPath(), "wd400-" & Guid.NewGuid().ToString("N"))
@@ -36,8 +39,7 @@ Public Class Desktop
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(Home, "data"))
         Environment.CurrentDirectory = Home
 
-        Dim stub As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Datalogger.exe")
-        StartServer("socat", "pty,link=COM3,raw,echo=0 ""EXEC:mono " & stub & """")
+        Plug("COM3", DataloggerStandIn)
         FtpFolder = Path.Combine(Home, "ftp")
         Directory.CreateDirectory(FtpFolder)
         Dim probe As New TcpListener(Net.IPAddress.Loopback, 0)
@@ -46,8 +48,8 @@ Public Class Desktop
         probe.Stop()
         StartServer("/usr/bin/python3", "-m pyftpdlib -i 127.0.0.1 -p " & FtpPort & " -w -u wd400 -P secret -d " & FtpFolder)
         Dim ready As Date = Now.AddSeconds(20)
-        Do Until File.Exists("COM3") AndAlso Listening(FtpPort)
-            If Now > ready Then Throw New TimeoutException("The datalogger stand-in or the FTP server did not start.")
+        Do Until Listening(FtpPort)
+            If Now > ready Then Throw New TimeoutException("The FTP server did not start.")
             Thread.Sleep(100)
         Loop
 
@@ -69,9 +71,21 @@ Public Class Desktop
         started.WaitOne()
     End Sub
 
-    Private Sub StartServer(ByVal program As String, ByVal arguments As String)
+    Private Shared Function StartServer(ByVal program As String, ByVal arguments As String) As Process
         servers.Add(Process.Start(New ProcessStartInfo(program, arguments) With {.UseShellExecute = False}))
-    End Sub
+        Return servers.Last()
+    End Function
+
+    ''' <summary>Links a device, a command that socat runs, to a port in the run folder.</summary>
+    Public Shared Function Plug(ByVal port As String, ByVal device As String) As Process
+        Dim socat As Process = StartServer("socat", "pty,link=" & port & ",raw,echo=0 ""EXEC:" & device & """")
+        Dim ready As Date = Now.AddSeconds(20)
+        Do Until File.Exists(port)
+            If Now > ready Then Throw New TimeoutException("No device came up on " & port & ".")
+            Thread.Sleep(100)
+        Loop
+        Return socat
+    End Function
 
     Private Shared Function Listening(ByVal port As Integer) As Boolean
         Try
