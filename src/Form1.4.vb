@@ -138,8 +138,9 @@ Partial Public Class Form1
         End If
 
         ' Opened in append mode, so an existing file keeps its contents and the download is added
-        ' after them.
-        readfile = My.Computer.FileSystem.OpenTextFileWriter(txtFile.Text, True)
+        ' after them. The box shows the download as it comes, so its path is kept and put back.
+        Dim percorso As String = txtFile.Text
+        readfile = My.Computer.FileSystem.OpenTextFileWriter(percorso, True)
 
         PulisciSeriale(SerialPort1)
         ScriviSeriale("A", SerialPort1)
@@ -149,11 +150,12 @@ Partial Public Class Form1
         ' the pause is dropped before chunk reading starts.
         PulisciSeriale(SerialPort1)
         riga = ""
-        ' The loop ends only when a chunk contains "@". That final chunk is shown but never
-        ' written to the file.
+        ' The loop ends when a chunk contains "@", or at "%%" when the datalogger stops answering.
+        ' The final chunk is shown but never written to the file.
         Do While Not riga.Contains("@")
             Separatore = "#"
             riga = LeggiSerialeChunk("#")
+            If riga = "%%" Then Exit Do
             txtFile.Text = riga
             If Not riga.Contains("@") Then
                 readfile.WriteLine(riga)
@@ -163,8 +165,13 @@ Partial Public Class Form1
             ' busy.
             Application.DoEvents()
         Loop
-        txtFile.Text = "File saved."
+        txtFile.Text = percorso
         readfile.Close()
+        If riga = "%%" Then
+            MsgBox("Download not completed.")
+        Else
+            MsgBox("File saved.")
+        End If
     End Sub
 
     Private Sub SaveFileDialog1_FileOk(sender As Object, e As CancelEventArgs) Handles SaveFileDialog1.FileOk
@@ -232,7 +239,11 @@ Partial Public Class Form1
         ' name.
         SaveFileDialog1.FileName = "" + TXTHWEUI.Text + "_" + CStr(Now.Day) + "_" + CStr(Now.Month) + "_" + CStr(Now.Year) + "_" + CStr(Now.Hour) + "_" + CStr(Now.Minute) + "_" + CStr(Now.Second) + ".txt"
 
-        SaveFileDialog1.ShowDialog()
+        If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
+            SaveFileDialog1.Dispose()
+            txtFile.Text = ""
+            Exit Sub
+        End If
         txtFile.Text = SaveFileDialog1.FileName
         SaveFileDialog1.Dispose()
         Application.DoEvents()

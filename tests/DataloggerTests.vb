@@ -261,11 +261,14 @@ Public Class DataloggerTests
                  Assert.StartsWith(HWEUI & "_" & Now.Day & "_" & Now.Month & "_" & Now.Year & "_", proposed)
                  Dim download As String = form.txtFile.Text
                  Assert.Equal(proposed, Path.GetFileName(download))
-                 Press(form.cmdScriviFile)
-                 Assert.Equal("File saved.", form.txtFile.Text)
+                 Press(form.cmdScriviFile, Reply(DialogResult.OK))
+                 Assert.Equal({"File saved."}, Messages)
+                 Assert.Equal(download, form.txtFile.Text)
                  Dim records As String() = File.ReadAllLines(download)
                  Assert.Equal(count, records.Length)
                  Assert.All(records, Sub(r) Assert.Matches("^\d\d/\d\d/\d{4} [\d:]{8};", r))
+                 Press(form.cmdScriviFile, Reply(DialogResult.OK))
+                 Assert.Equal(records.Concat(records), File.ReadAllLines(download))
 
                  Press(form.cmdAzzeraMemoria, Reply(DialogResult.Yes))
                  Press(form.cmdLeggiMemoria)
@@ -277,6 +280,26 @@ Public Class DataloggerTests
                  Press(form.cmdReset, Reply(DialogResult.Yes))
                  Press(form.cmdLeggiPreaccensione)
                  Assert.NotEqual("77", form.txtPreAccensione.Text)
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MemoryDownloadEndsUnfinishedWhenTheDataloggerIsUnplugged()
+        OnUi(Sub()
+                 Dim form As Global.WD400.Form1 = Program()
+                 If form.SerialPort1.IsOpen Then Press(form.cmdDisconnetti)
+                 Dim device As Process = Plug("COM4", DataloggerStandIn)
+                 Port(form, "COM04").PerformClick()
+                 Press(form.cmdConnetti)
+                 Press(form.cmdMemoria)
+                 Dim download As String = Saved("download.txt")
+                 Press(form.cmdScegliFile, Choose(download))
+                 device.Kill()
+                 device.WaitForExit()
+                 Press(form.cmdScriviFile, Reply(DialogResult.OK), Reply(DialogResult.OK))
+                 Assert.Equal({"Download not completed."}, Messages.Skip(1))
+                 Assert.Equal(download, form.txtFile.Text)
+                 Press(form.cmdDisconnetti)
              End Sub)
     End Sub
 
