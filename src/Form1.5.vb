@@ -11,6 +11,7 @@ Partial Public Class Form1
         Dim DirectoryFtpServer As String
         Dim Licenze As New DatiFTP
         Licenze.ShowDialog()
+        Licenze.Dispose()
 
         Dim leggoFTP As String
         Dim StrServer, strUser, strPwd, strFileConfig As String
@@ -18,8 +19,8 @@ Partial Public Class Form1
         Dim StrPort, StrTimeout As Integer
         'leggo il file di configurazione
         strFileConfig = Application.UserAppDataPath & "\ftpconnection.txt"
-        ' If the file is missing or cannot be read, the connection values stay unset and the
-        ' uploads still run with them.
+        ' If the file is missing, the connection values stay unset and the uploads still run with
+        ' them. If it cannot be read, the error is shown and nothing is uploaded.
         If My.Computer.FileSystem.FileExists(strFileConfig) = True Then
             Try
 
@@ -40,6 +41,7 @@ Partial Public Class Form1
                 DirectoryFtpServer = JSon.TrovaValore("ftpfolder")
             Catch ex As Exception
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
         End If
 
