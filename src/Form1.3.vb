@@ -7,8 +7,8 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Set by the Stop and Disconnect buttons and polled by the live-reading loop. The loop runs on the UI thread,
-    ''' so the click only gets through during that loop's Application.DoEvents call.
+    ''' Set by the Stop and Disconnect buttons and polled by the live-reading loop. The loop runs on
+    ''' the UI thread, so the click only gets through during that loop's Application.DoEvents call.
     ''' </summary>
     Public StopLetturaContinua As Boolean = False
 
