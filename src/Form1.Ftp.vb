@@ -9,14 +9,14 @@ Partial Public Class Form1
     Private Sub cmdUpload_Click(sender As Object, e As EventArgs) Handles cmdUpload.Click
 
         Dim DirectoryFtpServer As String
-        Dim Licenze As New DatiFTP
-        Licenze.ShowDialog()
-        Licenze.Dispose()
+        Dim DialogoFTP As New DatiFTP
+        DialogoFTP.ShowDialog()
+        DialogoFTP.Dispose()
 
         Dim leggoFTP As String
         Dim StrServer, strUser, strPwd, strFileConfig As String
         Dim strFileLocale() As String
-        Dim StrPort, StrTimeout As Integer
+        Dim intPort, intTimeout As Integer
         'leggo il file di configurazione
         strFileConfig = Application.UserAppDataPath & "\ftpconnection.txt"
         ' If the file is missing, the connection values stay unset and the uploads still run with
@@ -36,8 +36,8 @@ Partial Public Class Form1
                 strPwd = JSon.TrovaValore("ftppassword")
                 ' These two are assigned to Integer variables. A missing key returns "", which
                 ' cannot convert, so execution jumps to the Catch and the later keys are not read.
-                StrTimeout = JSon.TrovaValore("ftptimeout")
-                StrPort = JSon.TrovaValore("ftpport")
+                intTimeout = JSon.TrovaValore("ftptimeout")
+                intPort = JSon.TrovaValore("ftpport")
                 DirectoryFtpServer = JSon.TrovaValore("ftpfolder")
             Catch ex As Exception
                 MsgBox(Err.Description)
@@ -71,8 +71,8 @@ Partial Public Class Form1
             ' Each file is stored under its lowercased name, for example "Config.TXT" becomes
             ' "config.txt". A failed file is reported and the loop moves on, so "Upload completed"
             ' appears even after failures.
-            If Not FTP.Upload(StrServer, DirectoryFtpServer, strUser, strPwd, StrPort,
-                  StrTimeout, strFileLocale(i), LCase(Path.GetFileName(strFileLocale(i)))) Then
+            If Not FTP.Upload(StrServer, DirectoryFtpServer, strUser, strPwd, intPort,
+                  intTimeout, strFileLocale(i), LCase(Path.GetFileName(strFileLocale(i)))) Then
                 MsgBox("Uploading of " & Path.GetFileName(strFileLocale(i)) & " was not successful.", , "Error")
             End If
         Next
