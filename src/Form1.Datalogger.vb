@@ -37,12 +37,12 @@ Partial Public Class Form1
         ' separate saved port.
         If My.Computer.FileSystem.FileExists(Application.UserAppDataPath & "/COM.txt") Then
             fileread = My.Computer.FileSystem.OpenTextFileReader(Application.UserAppDataPath & "/COM.txt")
-            Dim b As String = fileread.ReadToEnd()
+            Dim COMsalvata As String = fileread.ReadToEnd()
             fileread.Close()
-            myRadioCOM(CInt(b) - 1).Checked = True
+            myRadioCOM(CInt(COMsalvata) - 1).Checked = True
             ' With this flag set, connecting uses the stored port until the application restarts.
             COMautomatica = True
-            COMdausare = b
+            COMdausare = COMsalvata
         End If
         pnTestoFile.Parent = SplitContainer1.Panel2
         PnConnessione.BringToFront()
@@ -52,17 +52,17 @@ Partial Public Class Form1
     End Sub
 
     Private Sub cmdConnetti_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdConnetti.Click
-        Dim a As String
+        Dim NumeroCOM As String
         If COMautomatica Then
-            a = COMdausare
+            NumeroCOM = COMdausare
         Else
-            a = CStr(myRadioCOM(myRadioCOM.Index).Tag)
+            NumeroCOM = CStr(myRadioCOM(myRadioCOM.Index).Tag)
         End If
         ' Refresh paints the message now, because the serial calls below block the UI thread.
-        txtConnessione.AppendText(vbCrLf & "Establishing connection on COM" & a & "...")
+        txtConnessione.AppendText(vbCrLf & "Establishing connection on COM" & NumeroCOM & "...")
         txtConnessione.Refresh()
         Try
-            If Seriale.ApriSeriale(SerialPort1, CInt(a)) Then
+            If Seriale.ApriSeriale(SerialPort1, CInt(NumeroCOM)) Then
                 Text = "WD400"
                 txtConnessione.AppendText(" OK")
                 txtConnessione.BackColor = Color.LightGreen
@@ -71,8 +71,8 @@ Partial Public Class Form1
                 ' handler returns before the buttons are enabled and before the port is saved.
                 Seriale.ScriviSeriale("v", SerialPort1)
                 txtConnessione.AppendText(vbCrLf)
-                Dim b As String = Seriale.LeggiSeriale()
-                If InStr(b, "RADIO OTR") = 0 Then
+                Dim Risposta As String = Seriale.LeggiSeriale()
+                If InStr(Risposta, "RADIO OTR") = 0 Then
                     txtConnessione.AppendText(vbCrLf & "Datalogger non found.")
                     Return
                 End If
@@ -84,25 +84,25 @@ Partial Public Class Form1
                 ' The 200 ms pause gives the device time to reply before reading. The HWEUI
                 ' request below clears the input buffer instead of pausing.
                 Strumenti.Attendi(200)
-                b = Seriale.LeggiSeriale()
+                Risposta = Seriale.LeggiSeriale()
                 txtConnessione.AppendText(" OK" & vbCrLf)
                 ' The title gathers name, DEVADDR and HWEUI as raw replies joined by " - ".
-                Text = Text & " - " & b
-                txtNomeRadio.Text = b
+                Text = Text & " - " & Risposta
+                txtNomeRadio.Text = Risposta
                 txtConnessione.AppendText("Reading DEVADDR...")
                 Seriale.ScriviSeriale("H0,", SerialPort1)
                 Strumenti.Attendi(200)
-                b = Seriale.LeggiSeriale()
+                Risposta = Seriale.LeggiSeriale()
                 txtConnessione.AppendText(" OK" & vbCrLf)
-                Text = Text & " - " & b
-                txtDEVADDR.Text = b
+                Text = Text & " - " & Risposta
+                txtDEVADDR.Text = Risposta
                 txtConnessione.AppendText("Reading HWEUI...")
                 Seriale.PulisciSeriale(SerialPort1)
                 Seriale.ScriviSeriale("=", SerialPort1)
-                b = Seriale.LeggiSeriale()
+                Risposta = Seriale.LeggiSeriale()
                 txtConnessione.AppendText(" OK" & vbCrLf)
-                Text = Text & " - " & b
-                TXTHWEUI.Text = b
+                Text = Text & " - " & Risposta
+                TXTHWEUI.Text = Risposta
             Else
                 txtConnessione.AppendText(vbCrLf & "Datalogger non trovato.")
                 Return
@@ -110,7 +110,7 @@ Partial Public Class Form1
             ' The port is saved only after a full handshake. False overwrites the file rather than
             ' appending.
             file = My.Computer.FileSystem.OpenTextFileWriter(Application.UserAppDataPath & "/COM.txt", False)
-            file.WriteLine(CInt(a))
+            file.WriteLine(CInt(NumeroCOM))
             file.Close()
             txtConnessione.SelectionStart = txtConnessione.TextLength
             cmdConnessione.Enabled = True
