@@ -128,7 +128,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub cmdScriviFile_Click(sender As Object, e As EventArgs) Handles cmdScriviFile.Click
-        Dim readfile As StreamWriter
+        Dim downloadfile As StreamWriter
         Dim riga As String
 
 
@@ -140,7 +140,7 @@ Partial Public Class Form1
         ' Opened in append mode, so an existing file keeps its contents and the download is added
         ' after them. The box shows the download as it comes, so its path is kept and put back.
         Dim percorso As String = txtFile.Text
-        readfile = My.Computer.FileSystem.OpenTextFileWriter(percorso, True)
+        downloadfile = My.Computer.FileSystem.OpenTextFileWriter(percorso, True)
 
         PulisciSeriale(SerialPort1)
         ScriviSeriale("A", SerialPort1)
@@ -158,7 +158,7 @@ Partial Public Class Form1
             If riga = "%%" Then Exit Do
             txtFile.Text = riga
             If Not riga.Contains("@") Then
-                readfile.WriteLine(riga)
+                downloadfile.WriteLine(riga)
             End If
             txtFile.Refresh()
             ' Lets the window repaint txtFile with each chunk while the loop keeps the UI thread
@@ -166,7 +166,7 @@ Partial Public Class Form1
             Application.DoEvents()
         Loop
         txtFile.Text = percorso
-        readfile.Close()
+        downloadfile.Close()
         If riga = "%%" Then
             MsgBox("Download not completed.")
         Else
@@ -206,11 +206,11 @@ Partial Public Class Form1
     End Sub
     Private Sub cmdReset_Click(sender As Object, e As EventArgs) Handles cmdReset.Click
         Dim Risposta As String
-        Dim MyVar As MsgBoxResult
+        Dim Conferma As MsgBoxResult
 
         ' Asks for confirmation because this erases both the settings and the saved data.
-        MyVar = MsgBox("Settings and saved data will be deleted from datalogger." + Chr(13) + Chr(10) + "Confirm?", MsgBoxStyle.YesNo, "Warning")
-        If MyVar = MsgBoxResult.Yes Then
+        Conferma = MsgBox("Settings and saved data will be deleted from datalogger." + Chr(13) + Chr(10) + "Confirm?", MsgBoxStyle.YesNo, "Warning")
+        If Conferma = MsgBoxResult.Yes Then
             PulisciSeriale(SerialPort1)
             ScriviSeriale("z5432,", SerialPort1)
             Risposta = LeggiSeriale()
@@ -219,12 +219,12 @@ Partial Public Class Form1
     End Sub
 
     Private Sub cmdAzzeraMemoria_Click(sender As Object, e As EventArgs) Handles cmdAzzeraMemoria.Click
-        Dim MyVar As MsgBoxResult
+        Dim Conferma As MsgBoxResult
         Dim Risposta As String
 
         ' Asks for confirmation because this erases all saved data on the datalogger.
-        MyVar = MsgBox("Saved data will be deleted from datalogger." + Chr(13) + Chr(10) + "Confirm?", MsgBoxStyle.YesNo, "Warning")
-        If MyVar = MsgBoxResult.Yes Then
+        Conferma = MsgBox("Saved data will be deleted from datalogger." + Chr(13) + Chr(10) + "Confirm?", MsgBoxStyle.YesNo, "Warning")
+        If Conferma = MsgBoxResult.Yes Then
             PulisciSeriale(SerialPort1)
             ScriviSeriale("b123,", SerialPort1)
             Risposta = LeggiSeriale()
@@ -274,9 +274,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub cmdScriviFileRadio_Click(sender As Object, e As EventArgs) Handles cmdScriviFileRadio.Click
-        Dim ChName As String
+        Dim EUI As String
 
-        Dim ChNumber As String
+        Dim EUIConTrattini As String
 
         Dim Fail As Boolean = False
         Dim TextLine As String = ""
@@ -284,8 +284,8 @@ Partial Public Class Form1
         Dim i As Int32
 
 
-        ChName = ""
-        ChNumber = ""
+        EUI = ""
+        EUIConTrattini = ""
 
         SaveFileDialog1.InitialDirectory = Application.LocalUserAppDataPath
 
@@ -351,15 +351,15 @@ Partial Public Class Form1
         file = My.Computer.FileSystem.OpenTextFileWriter(txtFileRadio.Text, False, encoding)
 
         'intestazione
-        ChName = LCase(Trim(Replace(TXTHWEUI.Text, vbNewLine, "")))
+        EUI = LCase(Trim(Replace(TXTHWEUI.Text, vbNewLine, "")))
         ' Splits the EUI into two-character groups joined by dashes. For example, 0011AABB22CC33DD
         ' becomes 00-11-aa-bb-22-cc-33-dd. The loop reads positions 3 to 15, so it expects 16
         ' characters. A shorter EUI leaves empty groups such as "00-11--".
-        ChNumber = Mid(ChName, 1, 2)
+        EUIConTrattini = Mid(EUI, 1, 2)
         For i = 3 To 15 Step 2
-            ChNumber = ChNumber + "-" + Mid(ChName, i, 2)
+            EUIConTrattini = EUIConTrattini + "-" + Mid(EUI, i, 2)
         Next
-        TextLine = Chr(34) + ChNumber + Chr(34) + " : {" + vbNewLine
+        TextLine = Chr(34) + EUIConTrattini + Chr(34) + " : {" + vbNewLine
 
         'timer
         TextLine = TextLine + Chr(9) + Chr(9) + Chr(34) + "nome" + Chr(34) + ": " + Chr(34) + txtNomeRadio.Text + Chr(34) + "," + vbNewLine
@@ -434,8 +434,8 @@ Partial Public Class Form1
 
         Dim TextLine As String = ""
 
-        Dim FILTRO As String
-        Dim FileOpen() As String
+        Dim TestoFileRadio As String
+        Dim FileScelti() As String
 
         Dim i As Integer
 
@@ -476,10 +476,10 @@ Partial Public Class Form1
             Exit Sub
         End If
 
-        ' Copies the selected names into FileOpen, which then holds one entry per chosen .rd file.
+        ' Copies the selected names into FileScelti, which then holds one entry per chosen .rd file.
         For i = 0 To OpenFileDialog1.FileNames.Count - 1
-            ReDim Preserve FileOpen(i)
-            FileOpen(i) = OpenFileDialog1.FileNames(i)
+            ReDim Preserve FileScelti(i)
+            FileScelti(i) = OpenFileDialog1.FileNames(i)
         Next
 
         OpenFileDialog1.Dispose()
@@ -487,16 +487,16 @@ Partial Public Class Form1
 
         'apro file leggo/scrivo
         TextLine = "{" + Chr(13) + Chr(10)
-        For i = 0 To FileOpen.Count - 1
-            fileread = My.Computer.FileSystem.OpenTextFileReader(FileOpen(i))
+        For i = 0 To FileScelti.Count - 1
+            fileread = My.Computer.FileSystem.OpenTextFileReader(FileScelti(i))
             ' Each .rd file holds one "eui" : { ... } member, not a complete object. Joining the
             ' members with commas and wrapping them in braces below forms the whole radio list.
-            FILTRO = fileread.ReadToEnd()
+            TestoFileRadio = fileread.ReadToEnd()
             fileread.Close()
-            TextLine = TextLine + FILTRO
+            TextLine = TextLine + TestoFileRadio
             ' A comma goes between entries but not after the last one, so the list stays well
             ' formed. With three files, commas follow only the first two.
-            If i < FileOpen.Count - 1 Then TextLine = TextLine + ","
+            If i < FileScelti.Count - 1 Then TextLine = TextLine + ","
             TextLine = TextLine + Chr(13) + Chr(10)
         Next
         TextLine = TextLine + "}"
