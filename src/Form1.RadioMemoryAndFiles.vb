@@ -209,7 +209,7 @@ Partial Public Class Form1
         Dim Conferma As MsgBoxResult
 
         ' Asks for confirmation because this erases both the settings and the saved data.
-        Conferma = MsgBox("Settings and saved data will be deleted from datalogger." + Chr(13) + Chr(10) + "Confirm?", MsgBoxStyle.YesNo, "Warning")
+        Conferma = MsgBox("Settings and saved data will be deleted from datalogger." + vbCrLf + "Confirm?", MsgBoxStyle.YesNo, "Warning")
         If Conferma = MsgBoxResult.Yes Then
             PulisciSeriale(SerialPort1)
             ScriviSeriale("z5432,", SerialPort1)
@@ -223,7 +223,7 @@ Partial Public Class Form1
         Dim Risposta As String
 
         ' Asks for confirmation because this erases all saved data on the datalogger.
-        Conferma = MsgBox("Saved data will be deleted from datalogger." + Chr(13) + Chr(10) + "Confirm?", MsgBoxStyle.YesNo, "Warning")
+        Conferma = MsgBox("Saved data will be deleted from datalogger." + vbCrLf + "Confirm?", MsgBoxStyle.YesNo, "Warning")
         If Conferma = MsgBoxResult.Yes Then
             PulisciSeriale(SerialPort1)
             ScriviSeriale("b123,", SerialPort1)
@@ -486,7 +486,7 @@ Partial Public Class Form1
         Application.DoEvents()
 
         'apro file leggo/scrivo
-        TextLine = "{" + Chr(13) + Chr(10)
+        TextLine = "{" + vbCrLf
         For i = 0 To FileScelti.Count - 1
             fileread = My.Computer.FileSystem.OpenTextFileReader(FileScelti(i))
             ' Each .rd file holds one "eui" : { ... } member, not a complete object. Joining the
@@ -497,7 +497,7 @@ Partial Public Class Form1
             ' A comma goes between entries but not after the last one, so the list stays well
             ' formed. With three files, commas follow only the first two.
             If i < FileScelti.Count - 1 Then TextLine = TextLine + ","
-            TextLine = TextLine + Chr(13) + Chr(10)
+            TextLine = TextLine + vbCrLf
         Next
         TextLine = TextLine + "}"
 
