@@ -237,7 +237,7 @@ Partial Public Class Form1
 
         ' Date and time fields are not zero-padded, so a time of 9:07:03 gives "_9_7_3" in the
         ' name.
-        SaveFileDialog1.FileName = "" + TXTHWEUI.Text + "_" + CStr(Now.Day) + "_" + CStr(Now.Month) + "_" + CStr(Now.Year) + "_" + CStr(Now.Hour) + "_" + CStr(Now.Minute) + "_" + CStr(Now.Second) + ".txt"
+        SaveFileDialog1.FileName = TXTHWEUI.Text + "_" + CStr(Now.Day) + "_" + CStr(Now.Month) + "_" + CStr(Now.Year) + "_" + CStr(Now.Hour) + "_" + CStr(Now.Minute) + "_" + CStr(Now.Second) + ".txt"
 
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
             SaveFileDialog1.Dispose()
@@ -252,7 +252,7 @@ Partial Public Class Form1
     Private Sub cmdScegliFileRadio_Click(sender As Object, e As EventArgs) Handles cmdScegliFileRadio.Click
 
         SaveFileDialog1.InitialDirectory = Application.LocalUserAppDataPath
-        SaveFileDialog1.FileName = "" + txtNomeRadio.Text + ".rd"
+        SaveFileDialog1.FileName = txtNomeRadio.Text + ".rd"
         SaveFileDialog1.Filter = "File Radio (*.rd) | *.rd"
 
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
@@ -289,7 +289,7 @@ Partial Public Class Form1
 
         SaveFileDialog1.InitialDirectory = Application.LocalUserAppDataPath
 
-        SaveFileDialog1.FileName = "" + txtNomeRadio.Text + ".rd"
+        SaveFileDialog1.FileName = txtNomeRadio.Text + ".rd"
         SaveFileDialog1.Filter = "File Radio (*.rd) | *.rd"
 
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
@@ -421,7 +421,6 @@ Partial Public Class Form1
         ' The preview text is trimmed before writing. AppendLine followed by WriteLine leaves two
         ' line breaks at the end of the file.
         TextLine = Trim(txtTestoFile.Text)
-        TextBuilder.Clear()
         TextBuilder.AppendLine(TextLine)
 
         file.WriteLine(TextBuilder.ToString)

@@ -19,9 +19,7 @@ Module JSon
 
         ' Everything up to and including the first "{" is dropped.
         Pos2 = InStr(Testo, "{")
-        Sinistra = Left(Testo, Pos2)
-        Destra = Right(Testo, Len(Testo) - Pos2)
-        Testo = Destra
+        Testo = Right(Testo, Len(Testo) - Pos2)
 
         ' Emptied first, so that a text with no pair leaves no keys, not Nothing or an earlier text's.
         ReDim objChiavi(-1)
@@ -57,9 +55,6 @@ Module JSon
 
             Indice = Indice + 1
         Loop
-
-        For Indice = 0 To UBound(objChiavi)
-        Next
 
     End Sub
 

@@ -26,7 +26,7 @@ Public Class RadioButtonArray
         ' Tag is the 1-based position, and ClickHandler turns it into the 0-based Index. Clicking
         ' COM03 gives Index 2.
         NewButton.Tag = Count
-        NewButton.Text = "COM" & Format(Count, "00").ToString
+        NewButton.Text = "COM" & Format(Count, "00")
         AddHandler NewButton.Click, AddressOf ClickHandler
         Return NewButton
     End Function
@@ -68,7 +68,7 @@ Public Class RadioButtonArray
     End Sub
 
     Public Sub ClickHandler(ByVal Sender As Object, ByVal e As EventArgs)
-        indice = CType(Sender.tag.ToString, Integer) - 1
+        indice = CType(Sender.Tag, Integer) - 1
         Form1.COMautomatica = False
     End Sub
 
