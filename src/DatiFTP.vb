@@ -36,12 +36,12 @@ Public Class DatiFTP
 	End Sub
 
 	Private Sub LeggiDati()
-		Dim filedir = Application.UserAppDataPath & "\ftpconnection.txt"
+		Dim filepath = Application.UserAppDataPath & "\ftpconnection.txt"
 		Dim txt As String
 
-		If My.Computer.FileSystem.FileExists(filedir) Then
+		If My.Computer.FileSystem.FileExists(filepath) Then
 			Try
-				fileread = My.Computer.FileSystem.OpenTextFileReader(filedir)
+				fileread = My.Computer.FileSystem.OpenTextFileReader(filepath)
 				txt = fileread.ReadToEnd()
 				fileread.Close()
 				JSon.Parse(txt)
